@@ -783,10 +783,10 @@ Partial Public Class MessageLog
 
 #Region "check characters entered in text fields"
     ''' <summary>
-    ''' Applies to the serial and location entry controls. Only digits, '*' and control characters
+    ''' Applies to the serial entry controls. Only digits, '*' and control characters
     ''' below code 32, such as backspace, get through.
     ''' </summary>
-    Private Sub checkkey(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbMAC2.KeyPress, tbMAC1.KeyPress, tbIP2.KeyPress, tbIP1.KeyPress, cbDispenser.KeyPress, cbTools.KeyPress, cbLocation.KeyPress
+    Private Sub checkkey(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbMAC2.KeyPress, tbMAC1.KeyPress, tbIP2.KeyPress, tbIP1.KeyPress, cbDispenser.KeyPress, cbTools.KeyPress
         ' A character above '9' is rejected, as is a printable character below '0' other than '*'.
         ' For example, 'A' and '-' are blocked, while '7', '*' and backspace pass.
         If (e.KeyChar > "9") Or (e.KeyChar < "0" And e.KeyChar > ChrW(31) And e.KeyChar <> "*"c) Then

@@ -21,6 +21,10 @@ Partial Public Class MessageLog
 
     Private inhibit As Boolean
     Private StringToWrite As String
+    ' first and last are the inclusive zero-based dvMessages indexes of the page shown (25 rows).
+    Private first, last As Integer
+    ' Characters of StringToWrite already printed; kept across PrintPage calls.
+    Private Offset As Integer
 
     ''' <summary>
     ''' Container the Windows Forms designer pattern uses for non-control components. It can be

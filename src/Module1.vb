@@ -21,8 +21,8 @@ Module Module1
             Dim DoneBrowse As Boolean
             ' The loop holds startup for about three seconds while pumping messages, so the splash
             ' form keeps painting. Timer + 3.0 is the deadline, in seconds since midnight.
-            Dim endTime As Double = Timer + 3.0
-            While Timer < endTime
+            Dim endTime As Double = DateAndTime.Timer + 3.0
+            While DateAndTime.Timer < endTime
                 Application.DoEvents()
             End While
             Try

@@ -12,11 +12,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 #Region "Email Variables"
 
-    ''' <summary>
-    ''' Index into ListBoxEmail of the address whose message-type checks are on screen. SetupEmail
-    ''' sets it to -3, and any negative value makes saveEmailChanges skip the per-address update.
-    ''' </summary>
-    Private lastEmailSelection As Integer
 
 #End Region
 

@@ -86,10 +86,10 @@ Partial Public Class frmMain
     Dim email As New Manager.MailSettings
     Dim emailstat As New Manager.StatusWindow
     ''' <summary>
-    ''' With no As clause the type follows the project's Option Infer setting: Integer when it is
-    ''' on, Object when it is off.
+    ''' Index into ListBoxEmail of the address whose message-type checks are on screen. SetupEmail
+    ''' sets it to -3, and any negative value makes saveEmailChanges skip the per-address update.
     ''' </summary>
-    Dim lastEmailSelection = -3
+    Dim lastEmailSelection As Integer = -3
     Dim SNMPTimeoutValue As Integer = 10
     ''' <summary>
     ''' MaintLogMessage and LstEmail are ListBox objects created in code rather than designer

@@ -90,9 +90,9 @@ Partial Public Class frmMain
         If inhibit = True Then Exit Sub
         ' Dir returns no name when the .chm file is absent from CurrentDir, so the not-found
         ' message is shown instead of calling ShowHelp.
-        If Dir(CurrentDir & "\" & "PATSystemDataManager.chm") <> "" Then
+        If Dir(IO.Path.Combine(CurrentDir, "PATSystemDataManager.chm")) <> "" Then
             Try
-                Help.ShowHelp(Me, CurrentDir & "\" & "PATSystemDataManager.chm")
+                Help.ShowHelp(Me, IO.Path.Combine(CurrentDir, "PATSystemDataManager.chm"))
             Catch ex As Exception
                 MsgBox(getUIString("Error opening Help file."), MsgBoxStyle.Critical, "")
             End Try
@@ -348,7 +348,7 @@ Partial Public Class frmMain
                                     Dim temp As Integer
                                     Try
                                         For temp = 0 To ListViewTool.SelectedItems.Count - 1
-                                            drow2 = dtTool.Rows.Find(selected)
+                                            drow2 = dtTool.Rows.Find(ListViewTool.SelectedItems(temp).Text)
                                             If Not drow2 Is Nothing Then
 
                                                 ' The tool's Dispenser column leads to its dispenser

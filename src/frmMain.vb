@@ -263,10 +263,6 @@ Partial Public Class frmMain
     ''' Starts False.
     ''' </summary>
     Dim EmailEnabled As Boolean                                         'Email enabled true/false
-    ''' <summary>
-    ''' Starts at 0.
-    ''' </summary>
-    Dim lastEmailSelection As Integer                                   'Last email selection from the treeview
     Dim MaxEmailID As Integer                                           'Max Email ID value
     ''' <summary>
     ''' Starts False.
