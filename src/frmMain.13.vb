@@ -126,7 +126,7 @@ Partial Public Class frmMain
         Dim logIndex As Integer
         Dim drv As DataRowView
         Dim lvItem As ListViewItem
-        Dim lastpage As Integer = Math.Max(dvMessages.Count - 1, 0) \ 25 * 25
+        Dim lastpage As Integer = (Math.Max(dvMessages.Count - 1, 0) \ 25) * 25
         Try
             ListView2.BeginUpdate()
             ListView2.Items.Clear()
