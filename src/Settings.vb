@@ -15,7 +15,7 @@ Public Class Settings
         MyBase.New()
         Text = "Settings"
         FormBorderStyle = Windows.Forms.FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterParent
+        StartPosition = FormStartPosition.CenterScreen
         MaximizeBox = False
         MinimizeBox = False
         ShowInTaskbar = False
