@@ -104,6 +104,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub AboutBoxShowsAndCloses()
+        Dim f = OpenMain()
+        Dim shown As splash = Nothing
+        Answering(Sub() f.MenuItemABOUT.PerformClick(), Sub(x)
+                                                           shown = x
+                                                           shown.BtnOK.PerformClick()
+                                                       End Sub)
+        Assert.True(shown.BtnOK.Visible)
+        Assert.True(shown.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub ExitClosesTheProgram()
         Dim f = OpenMain()
         f.MenuItemExit.PerformClick()
