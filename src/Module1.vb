@@ -631,4 +631,74 @@ Module Module1
 
         End Try
     End Sub
+    ''' <summary>
+    ''' Draws one page of StringToWrite for a print document's PrintPage handler. Offset, the count
+    ''' of characters already printed, persists between calls.
+    ''' </summary>
+    Public Sub PrintTextPage(ByVal PrintDocument1 As System.Drawing.Printing.PrintDocument, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal StringToWrite As String, ByRef Offset As Integer)
+
+        Try
+
+
+            Dim strFormat As StringFormat
+            Dim linesPerPage As Integer
+            Dim charsPerPage As Integer
+            Dim drawFont As Font
+            Dim leftMargin As Integer
+            Dim topMargin As Integer
+            Dim rectPrintingArea As RectangleF
+            Dim dummy As Integer
+
+            ' A fixed-width font keeps the columns laid out by the text aligned on paper.
+            drawFont = New Font("Courier New", 10, FontStyle.Regular)
+
+            With PrintDocument1.DefaultPageSettings
+                ' Despite their names, linesPerPage and charsPerPage hold the printable height and
+                ' width. PaperSize and Margins report both in hundredths of an inch.
+                linesPerPage = .PaperSize.Height - .Margins.Top - .Margins.Bottom
+                charsPerPage = .PaperSize.Width - .Margins.Left - .Margins.Right
+                leftMargin = .Margins.Left
+                topMargin = .Margins.Top
+            End With
+            ' In landscape the paper dimensions are swapped, so width and height trade places.
+            If PrintDocument1.DefaultPageSettings.Landscape Then
+                dummy = linesPerPage
+                linesPerPage = charsPerPage
+                charsPerPage = dummy
+            End If
+
+            rectPrintingArea = New RectangleF(leftMargin, topMargin, charsPerPage, linesPerPage)
+            ' LineLimit draws only whole lines. A partly fitting last line is left for the next
+            ' page rather than clipped.
+            strFormat = New StringFormat(StringFormatFlags.LineLimit)
+
+            Dim numLinesPrinted As Integer
+            Dim numCharsPrinted As Integer
+
+            ' MeasureString reports how many characters of the unprinted remainder fit on this
+            ' page. Mid is one-based, so Offset + 1 starts at the first character not yet printed.
+            e.Graphics.MeasureString(Mid(StringToWrite, Offset + 1), drawFont, _
+                                            New SizeF(charsPerPage, linesPerPage), _
+                                             strFormat, numCharsPrinted, numLinesPrinted)
+            e.Graphics.DrawString(Mid(StringToWrite, Offset + 1), drawFont, Brushes.Black, _
+                                        rectPrintingArea, strFormat)
+            ' If 3000 characters remain and 1800 fit, Offset becomes 1800 and the next call starts
+            ' at character 1801.
+            Offset += numCharsPrinted
+            If (Offset < StringToWrite.Length) Then
+                e.HasMorePages = True
+
+
+            Else
+
+                e.HasMorePages = False
+                ' Offset is reset so the next print job, such as the next group of four in
+                ' btnPrint_Click, starts from the beginning of its text.
+                Offset = 0
+
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
 End Module

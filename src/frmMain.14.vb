@@ -79,57 +79,10 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Draws StringToWrite across as many pages as it needs, in the same way as MessageLog's
-    ''' handler: Courier New 10 within the margins, whole lines only, continuing at Offset.
+    ''' Draws StringToWrite across as many pages as it needs, continuing at Offset.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Try
-            Dim strFormat As StringFormat
-            Dim linesPerPage As Integer
-            Dim charsPerPage As Integer
-            Dim drawFont As Font
-            Dim leftMargin As Integer
-            Dim topMargin As Integer
-            Dim rectPrintingArea As RectangleF
-            Dim dummy As Integer
-
-            drawFont = New Font("Courier New", 10, FontStyle.Regular)
-
-            ' Printable height and width in hundredths of an inch, swapped in landscape.
-            With PrintDocument1.DefaultPageSettings
-                linesPerPage = .PaperSize.Height - .Margins.Top - .Margins.Bottom
-                charsPerPage = .PaperSize.Width - .Margins.Left - .Margins.Right
-                leftMargin = .Margins.Left
-                topMargin = .Margins.Top
-            End With
-            If PrintDocument1.DefaultPageSettings.Landscape Then
-                dummy = linesPerPage
-                linesPerPage = charsPerPage
-                charsPerPage = dummy
-            End If
-
-            rectPrintingArea = New RectangleF(leftMargin, topMargin, charsPerPage, linesPerPage)
-            strFormat = New StringFormat(StringFormatFlags.LineLimit)
-
-            Dim numLinesPrinted As Integer
-            Dim numCharsPrinted As Integer
-
-            e.Graphics.MeasureString(Mid(StringToWrite, Offset + 1), drawFont, _
-                                            New SizeF(charsPerPage, linesPerPage), _
-                                             strFormat, numCharsPrinted, numLinesPrinted)
-            e.Graphics.DrawString(Mid(StringToWrite, Offset + 1), drawFont, Brushes.Black, _
-                                        rectPrintingArea, strFormat)
-            Offset += numCharsPrinted
-            If (Offset < StringToWrite.Length) Then
-                e.HasMorePages = True
-            Else
-                e.HasMorePages = False
-                Offset = 0
-            End If
-        Catch ex As Exception
-            ' A failed page ends the job, so the next job starts at its own beginning.
-            Offset = 0
-        End Try
+        PrintTextPage(PrintDocument1, e, StringToWrite, Offset)
     End Sub
 
     ''' <summary>

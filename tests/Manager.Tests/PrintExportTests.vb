@@ -40,7 +40,7 @@ Public Class PrintExportTests
     End Function
 
     Private Function NewFile() As String
-        Return Path.Combine(NewDataFolder(), "log.txt")
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".txt")
     End Function
 
     Private Function Ids(ByVal f As frmMain) As String

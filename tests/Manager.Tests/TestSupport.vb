@@ -49,8 +49,8 @@ Public Module TestSupport
     End Sub
 
     ''' <summary>
-    ''' Runs act while answering, in order, each modal window that opens (MsgBox boxes too): each
-    ''' answer gets the window and must close it, for instance by setting DialogResult or clicking
+    ''' Runs act while answering, in order, each modal window that opens or opens again (MsgBox
+    ''' boxes too): each answer gets the window and must close it, for instance by setting DialogResult or clicking
     ''' a button. A modal window left without an answer is cancelled. Returns the texts of the
     ''' windows answered (a MsgBox's message, otherwise the window's Text).
     ''' </summary>
@@ -60,6 +60,7 @@ Public Module TestSupport
         Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
+                               seen.RemoveWhere(Function(x) Not x.Visible)
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                    If f.Modal AndAlso f.Visible AndAlso Not f.InvokeRequired AndAlso seen.Add(f) Then
                                        texts.Add(BoxText(f))
