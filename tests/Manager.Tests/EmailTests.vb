@@ -42,11 +42,6 @@ Public Class EmailTests
     Public Sub AddedAddressesAndTicksAreKeptAfterRestart()
         Dim dir = NewDataFolder()
         Dim f = OpenMain(dir)
-        ' The duplicate is refused and its dialog shown again; that second showing is cancelled.
-        Dim duplicate As Action(Of Form) = Sub(w)
-                                               AddHandler w.VisibleChanged, Sub() If w.Visible Then w.BeginInvoke(Reply(DialogResult.Cancel), w)
-                                               AddAs("a@x.com")(w)
-                                           End Sub
         Dim texts = Answering(Sub() f.MenuItemEmail.PerformClick(),
             Sub(w)
                 Dim m As MailSettings = w
@@ -56,13 +51,14 @@ Public Class EmailTests
                 m.btnSave.PerformClick()
                 m.BtnAdd.PerformClick()
                 m.BtnAdd.PerformClick()
+                ' The duplicate is refused and its dialog shown again, then cancelled.
                 m.BtnAdd.PerformClick()
                 ' b@x.com, added last, is selected: tick type 3 as a click in the list does.
                 m.LVMessages.Items(3).Checked = True
                 m.btnSave.Enabled = True
                 m.btnSave.PerformClick()
                 m.btnClose.PerformClick()
-            End Sub, AddAs("a@x.com"), AddAs("b@x.com"), duplicate, Reply(DialogResult.OK))
+            End Sub, AddAs("a@x.com"), AddAs("b@x.com"), AddAs("a@x.com"), Reply(DialogResult.OK), Reply(DialogResult.Cancel))
         Assert.Equal("E-mail address already exists.", texts(4))
         f.Close()
 
