@@ -47,10 +47,12 @@ Public Class StartTests
         File.Delete(Path.Combine(dir, "PDM1.mdb"))
         Dim p = StartIn(dir, True)
         ' The splash closes after about three seconds and the message takes its place; answering
-        ' it ends the program without a main window.
-        Threading.Thread.Sleep(6000)
-        Xdo("key Return")
-        Assert.True(p.WaitForExit(10000))
+        ' it (Return) ends the program without a main window.
+        For i = 1 To 20
+            If p.WaitForExit(1000) Then Exit For
+            Xdo("key Return")
+        Next
+        Assert.True(p.HasExited)
     End Sub
 
     <Fact>
