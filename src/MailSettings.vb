@@ -35,10 +35,10 @@ Partial Class MailSettings
     End Sub
 
     ''' <summary>
-    ''' One handler serves four controls through Handles, so any edit to either text box, a click in
-    ''' the fault list, or toggling CheckBox1 marks the settings as changed.
+    ''' One handler serves four controls through Handles, so any edit to either text box, a click or
+    ''' tick in the fault list, or toggling CheckBox1 marks the settings as changed.
     ''' </summary>
-    Private Sub ThingsHaveChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxSource.TextChanged, TextBoxSMTPServer.TextChanged, LVMessages.Click, CheckBox1.CheckedChanged
+    Private Sub ThingsHaveChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxSource.TextChanged, TextBoxSMTPServer.TextChanged, LVMessages.Click, LVMessages.ItemChecked, CheckBox1.CheckedChanged
         ' TextChanged also fires when code sets a box's Text, so filling in the boxes after
         ' construction enables Save as well.
         btnSave.Enabled = True

@@ -42,9 +42,11 @@ Public Class EmailTests
     Public Sub AddedAddressesAndTicksAreKeptAfterRestart()
         Dim dir = NewDataFolder()
         Dim f = OpenMain(dir)
+        Dim saveShown As New List(Of Boolean)
         Dim texts = Answering(Sub() f.MenuItemEmail.PerformClick(),
             Sub(w)
                 Dim m As MailSettings = w
+                saveShown.Add(m.btnSave.Enabled)
                 m.CheckBox1.Checked = True
                 m.TextBoxSMTPServer.Text = "mail.x.com"
                 m.TextBoxSource.Text = "pdm@x.com"
@@ -53,13 +55,15 @@ Public Class EmailTests
                 m.BtnAdd.PerformClick()
                 ' The duplicate is refused and its dialog shown again, then cancelled.
                 m.BtnAdd.PerformClick()
-                ' b@x.com, added last, is selected: tick type 3 as a click in the list does.
+                ' b@x.com, added last, is selected: tick type 3 as a click on its box does.
+                saveShown.Add(m.btnSave.Enabled)
                 m.LVMessages.Items(3).Checked = True
-                m.btnSave.Enabled = True
+                saveShown.Add(m.btnSave.Enabled)
                 m.btnSave.PerformClick()
                 m.btnClose.PerformClick()
             End Sub, AddAs("a@x.com"), AddAs("b@x.com"), AddAs("a@x.com"), Reply(DialogResult.OK), Reply(DialogResult.Cancel))
         Assert.Equal("E-mail address already exists.", texts(4))
+        Assert.Equal({False, False, True}, saveShown)
         f.Close()
 
         Dim g = OpenMain(dir)
