@@ -159,5 +159,6 @@ Public Class Discover
             ListView1.Items(idx).SubItems(1).Text = temp
             dr.Item("IPAddress") = temp
         End If
+        f.Dispose()
     End Sub
 End Class

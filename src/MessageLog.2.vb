@@ -215,7 +215,7 @@ Partial Public Class MessageLog
                 MsgBox(getUIString("Nothing to print!"), MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
-
+            MsgBox(getUIString("Print Error."), MsgBoxStyle.OKOnly, "")
         End Try
         inhibit = False
     End Sub

@@ -155,10 +155,11 @@ Module Module1
                     MsgBox("PDM2.mdb " & getUIString("not found") & ".", MsgBoxStyle.Critical, "")
                 End If
             Catch ex As Exception
+                MsgBox("Fatal Error.", MsgBoxStyle.OkOnly, "")
             End Try
         Catch ex As Exception
-            ' The inner Try swallows anything thrown while checking files or running the main
-            ' form. Only failures outside it reach this catch, such as those in the wait, the
+            ' The inner Try reports anything thrown while checking files or running the main
+            ' form. Failures outside it reach this catch, such as those in the wait, the
             ' settings reads or the browse loop.
             MsgBox("Fatal Error.", MsgBoxStyle.OkOnly, "")
         End Try

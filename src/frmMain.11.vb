@@ -53,8 +53,8 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Writes the server, sender and enabled flag to dtSettings and saves them through
     ''' SaveSettingChanges. It then packs the checked message types of the displayed address into a
-    ''' bit mask and writes that mask to the database. If anything throws outside the inner adapter
-    ''' block, pending changes in both tables are rejected.
+    ''' bit mask and writes that mask to the database. If anything throws, the adapter update
+    ''' included, pending changes in both tables are rejected.
     ''' </summary>
     Private Sub saveEmailChanges(ByVal sender As Object, ByVal e As System.EventArgs)
         'saves setting changes to the database
@@ -117,14 +117,14 @@ Partial Public Class frmMain
                 EmailRow = dtEmail.Rows.Find(email.ListBoxEmail.Items(lastEmailSelection))
                 If Not EmailRow Is Nothing Then
                     EmailRow.Item("settings") = settintValue
-                    ' Adapter errors inside this block are swallowed, so the save button is still
-                    ' disabled afterwards.
+                    ' An adapter error is passed on to the outer Catch, which reports it and
+                    ' leaves the save button enabled.
                     Monitor.Enter(dsdisp)
                     Try
                         daEmail.Update(dtEmail)
                         dtEmail.AcceptChanges()
                     Catch ex As Exception
-
+                        Throw
                     Finally
                         Monitor.Exit(dsdisp)
                     End Try
@@ -324,6 +324,9 @@ Partial Public Class frmMain
                                     daEmail.Update(dtEmail)
                                     dtEmail.AcceptChanges()
                                 Catch ex As Exception
+                                    ' The old address is kept on screen, and the error is reported below.
+                                    dtEmail.RejectChanges()
+                                    Throw
                                 Finally
                                     Monitor.Exit(dsdisp)
                                 End Try

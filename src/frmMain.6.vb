@@ -611,6 +611,7 @@ Partial Public Class frmMain
 
         Catch
         End Try
+        Cfg.Dispose()
         Cfg = Nothing
     End Sub
 

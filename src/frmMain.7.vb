@@ -327,7 +327,7 @@ Partial Public Class frmMain
                                             End If
                                         Next
                                     Catch ex As Exception
-
+                                        MsgBox(getUIString("Print Error."), MsgBoxStyle.OKOnly, "")
                                     End Try
 
                                 End If
@@ -360,7 +360,7 @@ Partial Public Class frmMain
 
                                         Next
                                     Catch ex As Exception
-
+                                        MsgBox(getUIString("Print Error."), MsgBoxStyle.OKOnly, "")
                                     End Try
 
                                 End If
@@ -400,7 +400,7 @@ Partial Public Class frmMain
 
                                         Next
                                     Catch ex As Exception
-
+                                        MsgBox(getUIString("Print Error."), MsgBoxStyle.OKOnly, "")
                                     End Try
 
                                 End If

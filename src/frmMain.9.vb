@@ -433,7 +433,7 @@ Partial Public Class frmMain
                 End If
 				
                 ' Records this dispenser as the current occupant of the port.
-                trow2.Item("Dispenser") = cycleinfo(0)
+                If Not trow2 Is Nothing Then trow2.Item("Dispenser") = cycleinfo(0)
 				
                 ' Saves the tool, dispenser and port tables before the view is refreshed.
                 UpdateDB()

@@ -137,9 +137,11 @@ Public Class LocationInfo
         End If
         Try
             sn = ComboBoxSerialNumber.SelectedItem
-            ' Selecting the location raises the handler above and enables Save again, so it is
-            ' disabled once more after the load.
-            ComboBoxLocation.SelectedItem = dtDisp.Rows.Find(ComboBoxSerialNumber.SelectedItem)("Location")
+            ' The previous selection is cleared, then setting the text selects a listed location
+            ' or shows one that is not listed. This raises the handler above and enables Save
+            ' again, so Save is disabled once more after the load.
+            ComboBoxLocation.SelectedIndex = -1
+            ComboBoxLocation.Text = dtDisp.Rows.Find(ComboBoxSerialNumber.SelectedItem)("Location")
             ButtonSave.Enabled = False
         Catch ex As Exception
         End Try

@@ -98,6 +98,32 @@ Public Class EmailTests
         Assert.Equal(8, dt.Rows(0)("settings"))
     End Sub
 
+    <Fact>
+    Public Sub RefusedMaskOrRenameIsReportedAndNotShownAsStored()
+        Dim dir = AlertData("")
+        Sql(dir, "PDM2", "CREATE TRIGGER refuse BEFORE UPDATE ON Email BEGIN SELECT RAISE(ABORT, 'refused'); END;")
+        Dim f = OpenMain(dir)
+        Dim afterSave As Boolean
+        Dim listed As String = ""
+        Dim texts = Answering(Sub() f.MenuItemEmail.PerformClick(),
+            Sub(w)
+                Dim m As MailSettings = w
+                m.ListBoxEmail.SelectedIndex = 0
+                m.LVMessages.Items(4).Checked = True
+                m.btnSave.PerformClick()
+                afterSave = m.btnSave.Enabled
+                m.ListBoxEmail.SelectedIndex = 0
+                m.BtnEdit.PerformClick()
+                listed = String.Join(" ", m.ListBoxEmail.Items.Cast(Of Object))
+                m.DialogResult = DialogResult.Cancel
+            End Sub, Reply(DialogResult.OK), AddAs("c@x.com"), Reply(DialogResult.OK))
+        Assert.True(afterSave)
+        Assert.Equal({"Error saving changes.", "Error updating selected e-mail address in database."}, {texts(1), texts(3)})
+        Assert.Equal("a@x.com b@x.com", listed)
+        Assert.Equal(8, Field(f, "dtEmail").Rows.Find("a@x.com")("settings"))
+        f.Close()
+    End Sub
+
     ''' <summary>A minimal mail server on 127.0.0.1:25 that takes every mail and notes its recipients.</summary>
     Private Function ListenSmtp(ByVal rcpts As List(Of String)) As TcpListener
         Dim l As New TcpListener(IPAddress.Loopback, 25)

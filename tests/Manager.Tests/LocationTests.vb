@@ -33,4 +33,29 @@ Public Class LocationTests
         Assert.Equal("Unknown Unknown Unknown:1234567", Locations(g))
         g.Close()
     End Sub
+
+    <Fact>
+    Public Sub SwitchingUnitsShowsEachUnitsOwnLocation()
+        Dim f = OpenMain()
+        Feed(f, 3, Status("1234567", 52000, "7654321", 1500, 305419896))
+        Feed(f, 4, Status("1234999", 100, "None", 0, 0))
+        f.TreeView1.SelectedNode = f.TreeView1.Nodes(1).Nodes(0).Nodes(0)
+        Dim shown As String = ""
+        Answering(Sub() f.MenuItemLocation.PerformClick(),
+            Sub(w)
+                Dim l As LocationInfo = w
+                l.ComboBoxLocation.Text = "Bay 9"
+                l.ButtonSave.PerformClick()
+                l.ComboBoxSerialNumber.SelectedItem = "1234999"
+                shown = l.ComboBoxLocation.Text
+                l.ComboBoxSerialNumber.SelectedItem = "1234567"
+                shown &= " " & l.ComboBoxLocation.Text
+                ' Picking the other unit's listed location replaces it.
+                l.ComboBoxLocation.SelectedItem = "Unknown"
+                shown &= " " & l.ComboBoxLocation.Text
+                l.ButtonClose.PerformClick()
+            End Sub)
+        Assert.Equal("Unknown Bay 9 Unknown", shown)
+        f.Close()
+    End Sub
 End Class
