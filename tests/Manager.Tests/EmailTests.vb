@@ -112,7 +112,6 @@ Public Class EmailTests
                 m.LVMessages.Items(4).Checked = True
                 m.btnSave.PerformClick()
                 afterSave = m.btnSave.Enabled
-                m.ListBoxEmail.SelectedIndex = 0
                 m.BtnEdit.PerformClick()
                 listed = String.Join(" ", m.ListBoxEmail.Items.Cast(Of Object))
                 m.DialogResult = DialogResult.Cancel
