@@ -1,6 +1,6 @@
 ' Stand-in for the Ping component of the nsoftware IPWorks library, with only the members the
-' program calls (frmMain.9.vb requestinfo, frmMain.12.vb TimerPort_Tick). It pings through
-' System.Net.NetworkInformation.Ping.
+' program calls (frmMain.DeviceUpdates.vb requestinfo, frmMain.Polling.vb TimerPort_Tick). It
+' pings through System.Net.NetworkInformation.Ping.
 Imports System.Net.NetworkInformation
 
 Namespace nsoftware.IPWorks

@@ -1,6 +1,6 @@
 ' Stand-in for the Smtp component of the nsoftware IPWorks library. It holds only the members the
-' program calls (the frmMain designer settings and sendmessage/Timer2 in frmMain.11.vb) and does
-' the mailing through System.Net.Mail.SmtpClient, to MailServer on port 25.
+' program calls (the frmMain designer settings and sendmessage/Timer2 in frmMain.EmailAndTcp.vb)
+' and does the mailing through System.Net.Mail.SmtpClient, to MailServer on port 25.
 Imports System.ComponentModel
 Imports System.Net.Mail
 Imports System.Net.Sockets

@@ -1,7 +1,7 @@
 Imports System.Collections.Concurrent
 
 ''' <summary>
-''' Devices (issue 6): the main window polling the stand-in dispenser (stubs/Dispenser, built with
+''' Devices: the main window polling the stand-in dispenser (stubs/Dispenser, built with
 ''' the tests) over a real TCP link, each test on its own loopback address through port 1.
 ''' </summary>
 Public Class DeviceTests

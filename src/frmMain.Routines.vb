@@ -14,8 +14,8 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Fills the e-mail dialog from the current settings and shows it modally. Its controls are
-    ''' wired to the handlers in frmMain.11.vb on the first call only. saveEmailChanges puts the
-    ''' saved server, sender and enabled flag into force.
+    ''' wired to the handlers in frmMain.EmailAndTcp.vb on the first call only. saveEmailChanges puts
+    ''' the saved server, sender and enabled flag into force.
     ''' </summary>
     Private Sub EmailSettings()
         Static wired As Boolean
