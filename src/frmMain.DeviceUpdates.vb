@@ -36,15 +36,15 @@ Partial Public Class frmMain
                             End Try
                         ElseIf ModeOfComm = 2 Then
                             Try
-                                ' A State other than 7 makes the connection get rebuilt from its
-                                ' current RemoteHost and bConnect_Click run, and the state is then
-                                ' tested again before sending.
-                                If Not VCom(comport).State = 7 Then
+                                ' A State other than sckConnected makes the connection get rebuilt
+                                ' from its current RemoteHost and bConnect_Click run, and the state
+                                ' is then tested again before sending.
+                                If Not VCom(comport).State = sckConnected Then
                                     SetupConnection(VCom(comport).RemoteHost, comport)
                                     bConnect_Click(comport)
 
                                 End If
-                                If VCom(comport).State = 7 Then
+                                If VCom(comport).State = sckConnected Then
                                     Try
                                         ' In this mode the request goes out without a carriage
                                         ' return.

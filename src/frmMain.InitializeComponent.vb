@@ -429,7 +429,7 @@ Partial Public Class frmMain
         'ToolBar1
         '
         Me.ToolBar1.Buttons.AddRange(New System.Windows.Forms.ToolBarButton() {Me.ToolBarButtonsep1, Me.ToolBarButtonexit, Me.ToolBarButtonsep2, Me.ToolBarButtonOnline, Me.ToolBarButtonsep3, Me.ToolBarButtondiscover, Me.ToolBarButtonsep4, Me.ToolBarButtonsep5, Me.ToolBarButtonview, Me.ToolBarButtonEmail, Me.ToolBarButtonsep6, Me.ToolBarButtonsep7, Me.ToolBarButtonMaint, Me.ToolBarButtonLocation, Me.ToolBarButton1, Me.ToolBarButton2})
-        Me.ToolBar1.ButtonSize = New System.Drawing.Size(OtherNumber, OtherNumber)
+        Me.ToolBar1.ButtonSize = New System.Drawing.Size(20, 20)
         Me.ToolBar1.DropDownArrows = True
         Me.ToolBar1.ImageList = Me.ImageList1
         Me.ToolBar1.Location = New System.Drawing.Point(0, 0)
@@ -677,7 +677,7 @@ Partial Public Class frmMain
         Me.BtnMessFilt.Location = New System.Drawing.Point(112, 380)
         Me.BtnMessFilt.Name = "BtnMessFilt"
         Me.BtnMessFilt.Size = New System.Drawing.Size(104, 24)
-        Me.BtnMessFilt.TabIndex = OtherNumber
+        Me.BtnMessFilt.TabIndex = 20
         Me.BtnMessFilt.Text = "Filter Log..."
         '
         'BtnMsgLogEnd
@@ -915,14 +915,14 @@ Partial Public Class frmMain
         '
         'Lbl11
         '
-        Me.Lbl11.Location = New System.Drawing.Point(144, OtherNumber)
+        Me.Lbl11.Location = New System.Drawing.Point(144, 20)
         Me.Lbl11.Name = "Lbl11"
         Me.Lbl11.Size = New System.Drawing.Size(130, 14)
         Me.Lbl11.TabIndex = 10
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(4, OtherNumber)
+        Me.Label12.Location = New System.Drawing.Point(4, 20)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(130, 16)
         Me.Label12.TabIndex = 9
@@ -1020,20 +1020,20 @@ Partial Public Class frmMain
         Me.GroupBox2.Location = New System.Drawing.Point(338, 122)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(204, 88)
-        Me.GroupBox2.TabIndex = OtherNumber
+        Me.GroupBox2.TabIndex = 20
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Communication Information"
         '
         'lbl8
         '
-        Me.lbl8.Location = New System.Drawing.Point(112, OtherNumber)
+        Me.lbl8.Location = New System.Drawing.Point(112, 20)
         Me.lbl8.Name = "lbl8"
         Me.lbl8.Size = New System.Drawing.Size(82, 14)
         Me.lbl8.TabIndex = 18
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(10, OtherNumber)
+        Me.Label8.Location = New System.Drawing.Point(10, 20)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(92, 16)
         Me.Label8.TabIndex = 17
@@ -1122,7 +1122,7 @@ Partial Public Class frmMain
         '
         'Lbl4
         '
-        Me.Lbl4.Location = New System.Drawing.Point(162, OtherNumber)
+        Me.Lbl4.Location = New System.Drawing.Point(162, 20)
         Me.Lbl4.Name = "Lbl4"
         Me.Lbl4.Size = New System.Drawing.Size(130, 14)
         Me.Lbl4.TabIndex = 9
@@ -1138,7 +1138,7 @@ Partial Public Class frmMain
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(12, OtherNumber)
+        Me.Label4.Location = New System.Drawing.Point(12, 20)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(140, 16)
         Me.Label4.TabIndex = 5

@@ -239,7 +239,7 @@ Partial Public Class frmMain
         Me.Label19.Location = New System.Drawing.Point(380, 80)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(140, 16)
-        Me.Label19.TabIndex = OtherNumber
+        Me.Label19.TabIndex = 20
         Me.Label19.Text = "Dispenser Cycles:"
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.TopRight
         '

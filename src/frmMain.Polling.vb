@@ -55,13 +55,13 @@ Partial Public Class frmMain
                                         End Try
                                     End If
                                 ElseIf ModeOfComm = 2 Then
-                                    ' Reconnects unless State is exactly 7, and reads only if
-                                    ' State is 7 after that attempt.
-                                    If Not VCom(comport).State = 7 Then
+                                    ' Reconnects unless State is sckConnected, and reads only if
+                                    ' State is sckConnected after that attempt.
+                                    If Not VCom(comport).State = sckConnected Then
                                         SetupConnection(row.Item("IPAddress"), comport)
                                         bConnect_Click(comport)
                                     End If
-                                    If VCom(comport).State = 7 Then
+                                    If VCom(comport).State = sckConnected Then
                                         Try
                                             WinsockConnection_DataArrival(comport)
                                         Catch
@@ -105,7 +105,7 @@ Partial Public Class frmMain
                                                 statwin.Visible = False
                                             End If
                                         ElseIf ModeOfComm = 2 Then
-                                            If Not VCom(comport).State = 0 Then
+                                            If Not VCom(comport).State = sckClosed Then
                                                 If statwin.Visible = False Then
                                                     statwin.Label1.Text = "Closing connection to " + row.Item("IPAddress") + "."
                                                     statwin.Visible = True
@@ -152,7 +152,7 @@ Partial Public Class frmMain
                                 End If
                             ElseIf ModeOfComm = 2 Then
                                 Try
-                                    If VCom(comport).State = 7 Then
+                                    If VCom(comport).State = sckConnected Then
                                         WinsockConnection_DataArrival(comport)
                                     End If
                                 Catch

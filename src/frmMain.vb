@@ -279,11 +279,9 @@ Partial Public Class frmMain
     Dim MaintLogInProgress As Boolean                                   'Maintence Log in progress
     Dim ModeOfComm As Integer                                           'Mode of communications set in Preferences Dialog Form
     ''' <summary>
-    ''' VB array bounds are upper bounds rather than counts, so ReDim x(OtherNumber) would give 21
-    ''' elements with indices 0 to 20, while ReDim x(OtherNumber - 1) gives exactly 20 with indices
-    ''' 0 to 19.
+    ''' Message type of the logged events and of error codes that convertMsgType does not list.
     ''' </summary>
-    Const OtherNumber As Integer = 20                                   'Number of sockets to open
+    Const OtherNumber As Integer = 20                                   'Message type "Other"
     Dim dummy As Integer                                                'Dummy variable
     Dim dummy2 As Integer                                               'Dummy variable
     Private StringToWrite As String                                     'String for printing
