@@ -77,7 +77,7 @@ Public Class LocationInfo
         End Set
     End Property
 
-    Private Sub Maint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LocationInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The lists are filled first so that updateLog can select sn in them.
         initializecombobox()
         updateLog()

@@ -6,7 +6,7 @@ Partial Public Class MessageLog
     ''' builds the sorted message view. The list stays empty until refreshMessageLog is called,
     ''' which happens after Show Results is pressed.
     ''' </summary>
-    Private Sub Maint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MessageLog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = getUIString("Message Log")
         Button1.Text = getUIString("Show Results")
         ' The position of each entry matters: ShowResults filters on the zero-based checked index,

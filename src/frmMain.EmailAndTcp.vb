@@ -61,11 +61,11 @@ Partial Public Class frmMain
 
         Dim EmailRow As DataRow
         Dim x As Integer
-        Dim settintValue As Integer
+        Dim settingValue As Integer
         Dim mult As Integer
         Try
             'Disconnects the control if a new SMTP Server is being used
-            If Not CStr(Trim(CStr(email.TextBoxSMTPServer.Text))) = SMTPServer Then
+            If Not Trim(email.TextBoxSMTPServer.Text) = SMTPServer Then
                 ' Waits for the old session to close before the new server name is stored.
                 ' DoEvents keeps the form responsive while Smtp1 reports disconnection.
                 If Smtp1.Connected Then
@@ -78,8 +78,8 @@ Partial Public Class frmMain
             End If
 
             'Sets new values
-            SMTPServer = Trim(CStr(email.TextBoxSMTPServer.Text))
-            FromEmail = Trim(CStr(email.TextBoxSource.Text))
+            SMTPServer = Trim(email.TextBoxSMTPServer.Text)
+            FromEmail = Trim(email.TextBoxSource.Text)
             EmailEnabled = email.CheckBox1.Checked
 
 
@@ -101,14 +101,14 @@ Partial Public Class frmMain
             'Update datatable if necessary
             If lastEmailSelection >= 0 Then
                 'GET SETTING VALUE TO SAVE
-                settintValue = 0
+                settingValue = 0
                 mult = 0
-                ' Item x contributes bit 2^x. With items 0 and 2 checked, settintValue becomes 1
+                ' Item x contributes bit 2^x. With items 0 and 2 checked, settingValue becomes 1
                 ' Or 4 = 5.
                 For x = 0 To email.LVMessages.Items.Count - 1
                     mult = 2 ^ x
                     If email.LVMessages.Items(x).Checked = True Then
-                        settintValue = settintValue Or mult
+                        settingValue = settingValue Or mult
                     End If
                 Next
                 ' lastEmailSelection still points at the address whose checks are on screen.
@@ -116,7 +116,7 @@ Partial Public Class frmMain
                 ' the new selection.
                 EmailRow = dtEmail.Rows.Find(email.ListBoxEmail.Items(lastEmailSelection))
                 If Not EmailRow Is Nothing Then
-                    EmailRow.Item("settings") = settintValue
+                    EmailRow.Item("settings") = settingValue
                     ' An adapter error is passed on to the outer Catch, which reports it and
                     ' leaves the save button enabled.
                     Monitor.Enter(dsdisp)
@@ -206,11 +206,11 @@ Partial Public Class frmMain
     Private Sub emailClose(ByVal sender As Object, ByVal e As System.EventArgs)
         'closes email settings form
         Try
-            If Trim(CStr(email.TextBoxSMTPServer.Text)) = "" And email.CheckBox1.Checked = True Then
+            If Trim(email.TextBoxSMTPServer.Text) = "" And email.CheckBox1.Checked = True Then
                 MsgBox(getUIString("SMTP Server has not been entered."), MsgBoxStyle.OkOnly)
                 Exit Sub
             End If
-            If Trim(CStr(email.TextBoxSource.Text)) = "" And email.CheckBox1.Checked = True Then
+            If Trim(email.TextBoxSource.Text) = "" And email.CheckBox1.Checked = True Then
                 MsgBox(getUIString("The source e-mail address has not been entered."), MsgBoxStyle.OkOnly)
                 Exit Sub
             End If
@@ -244,12 +244,12 @@ Partial Public Class frmMain
                 AddDlg.ShowDialog()
                 If AddDlg.DialogResult = Windows.Forms.DialogResult.OK Then
                     'Add email
-                    EmailRow = dtEmail.Rows.Find(Trim(CStr(AddDlg.TextBox1.Text)))
+                    EmailRow = dtEmail.Rows.Find(Trim(AddDlg.TextBox1.Text))
                     If EmailRow Is Nothing Then
                         Try
                             EmailRow = dtEmail.NewRow
                             MaxEmailID = MaxEmailID + 1
-                            EmailRow.Item("email") = Trim(CStr(AddDlg.TextBox1.Text))
+                            EmailRow.Item("email") = Trim(AddDlg.TextBox1.Text)
                             ' A new address starts with mask 0, meaning no message types are
                             ' selected.
                             EmailRow.Item("settings") = 0
@@ -315,9 +315,9 @@ Partial Public Class frmMain
                         AddDlg.ShowDialog()
                         If AddDlg.DialogResult = Windows.Forms.DialogResult.OK Then
                             'Save Revised Email
-                            tempRow = dtEmail.Rows.Find(Trim(CStr(AddDlg.TextBox1.Text)))
+                            tempRow = dtEmail.Rows.Find(Trim(AddDlg.TextBox1.Text))
                             If tempRow Is Nothing Then
-                                EmailRow.Item("email") = Trim(CStr(AddDlg.TextBox1.Text))
+                                EmailRow.Item("email") = Trim(AddDlg.TextBox1.Text)
                                 'Update database
                                 Monitor.Enter(dsdisp)
                                 Try
@@ -331,7 +331,7 @@ Partial Public Class frmMain
                                     Monitor.Exit(dsdisp)
                                 End Try
                                 done = True
-                            ElseIf Trim(CStr(AddDlg.TextBox1.Text)) <> EmailRow.Item("email") Then
+                            ElseIf Trim(AddDlg.TextBox1.Text) <> EmailRow.Item("email") Then
                                 MsgBox(getUIString("E-mail address already exists."), MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
                             Else
                                 'Saved with no change
@@ -493,10 +493,10 @@ Partial Public Class frmMain
     ' Connects to Alarm-device
     Private Sub bConnect_Click(ByVal portnumber As Integer)
         ' All members are called late-bound on Object, so a slot of the wrong type fails only at
-        ' run time and is swallowed here. A slot whose State is not 0 is closed before the new
-        ' Connect.
+        ' run time and is swallowed here. A slot whose State is not sckClosed is closed before the
+        ' new Connect.
         Try
-            If Not VCom(portnumber).State = 0 Then
+            If Not VCom(portnumber).State = sckClosed Then
                 VCom(portnumber).Close()
             End If
 
@@ -509,11 +509,12 @@ Partial Public Class frmMain
             Do
             Loop While TimeOfDay >= #11:59:55 PM#
             ' time out - 5 sec
-            Dim t2 As Double = DateAndTime.Timer + 5  ' get initial time
+            Dim t2 As Double = DateAndTime.Timer + TIMEOUT_CONNECTION  ' get initial time
 
-            ' Waits up to five seconds while the slot's State stays 6, pumping UI events. The
-            ' method returns after that time whether or not the state has changed.
-            While (VCom(portnumber).State = 6) And ((DateAndTime.Timer) < t2)
+            ' Waits up to TIMEOUT_CONNECTION seconds while the slot's State stays sckConnecting,
+            ' pumping UI events. The method returns after that time whether or not the state has
+            ' changed.
+            While (VCom(portnumber).State = sckConnecting) And ((DateAndTime.Timer) < t2)
                 Application.DoEvents()
             End While
         Catch ex As Exception

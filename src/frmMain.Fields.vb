@@ -108,7 +108,7 @@ Partial Public Class frmMain
     ''' </summary>
     Dim stream(255) As NetworkStream
     Dim LstEmail As New System.Windows.Forms.ListBox
-    Dim form1 As New Manager.Discover
+    Dim discoverForm As New Manager.Discover
     Dim incomingdata(255) As String
     ''' <summary>
     ''' Integer slots start at 0 and Boolean slots at False, so these counters and flags need no

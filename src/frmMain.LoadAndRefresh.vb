@@ -265,16 +265,16 @@ Partial Public Class frmMain
         Dim dr As DataRow
         Dim lvi As ListViewItem
         Try
-            form1.data = dtDiscover
-            form1.ListView1.Items.Clear()
+            discoverForm.data = dtDiscover
+            discoverForm.ListView1.Items.Clear()
             For Each dr In dtDiscover.Rows
                 lvi = New ListViewItem(dr.Item("COM").ToString)
                 lvi.SubItems.Add("")
                 lvi.Checked = (dr.Item("Enabled") = 1)
-                form1.ListView1.Items.Add(lvi)
+                discoverForm.ListView1.Items.Add(lvi)
             Next
-            form1.FillIt()
-            form1.ShowDialog()
+            discoverForm.FillIt()
+            discoverForm.ShowDialog()
             UpdateDB()
         Catch ex As Exception
         End Try
